@@ -204,7 +204,7 @@ Public Class Form1
             ' file.
             Do While (readData IsNot Nothing)
                 readData = Fs.ReadLine
-                Data(NData) = Double.Parse(readData)
+                Data(NData + 1) = Double.Parse(readData)
                 NData = NData + 1
             Loop
         Catch ex As Exception
@@ -266,9 +266,9 @@ Public Class Form1
         'A為窗函數係數
         'Hamming Window
         For i = 1 To FFTN
-            ' With A = 0.54 each weight is A + (1 - A)·cos, so weights run from 1.0 where the
-            ' cosine is 1 down to 0.08 where it is -1.
-            xData(i) = xData(i) * (A + (1 - A) * Math.Cos(i * pi2 / (FFTN - 1)))
+            ' With A = 0.54 each weight is A - (1 - A)·cos, so weights run from 0.08 at the ends,
+            ' where the cosine is 1, up to 1.0 in the middle, where it is -1.
+            xData(i) = xData(i) * (A - (1 - A) * Math.Cos(i * pi2 / (FFTN - 1)))
         Next i
 
         Dim m As Integer
@@ -328,8 +328,9 @@ Public Class Form1
                     xData(i) = xData(i) + xx
                     zData(i) = zData(i) + zz
                 Next i
+                xx = Wr
                 Wr = Wr * Wcos - Wi * Wsin
-                Wi = Wr * Wsin + Wi * Wcos
+                Wi = xx * Wsin + Wi * Wcos
             Next k
         Next j
 
@@ -344,7 +345,8 @@ Public Class Form1
                 Dgree = 1
             End If
             Dim DXY As Double
-            DXY = xData(i) * xData(i) + zData(i) * zData(i)
+            ' The arrays are 1-based: xData(1) holds frequency 0, so frequency i·dynum is at i + 1.
+            DXY = xData(i + 1) * xData(i + 1) + zData(i + 1) * zData(i + 1)
             ' One-sided spectrum: interior bins are doubled to add in the negative frequencies,
             ' and the end bins are counted once.
             Sxx(i) = Dgree * 2 * SamplT / FFTN * DXY

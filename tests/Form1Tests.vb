@@ -11,6 +11,27 @@ Public Class Form1Tests
         CType(form.Controls(name), Button).PerformClick()
     End Sub
 
+    ' Writes a data file of headerLines header lines, then the lines given, and returns its path.
+    Private Shared Function DataFile(headerLines As Integer, lines As IEnumerable(Of String)) As String
+        Dim path = System.IO.Path.GetTempFileName()
+        File.WriteAllLines(path, Enumerable.Repeat("header", headerLines).Concat(lines))
+        Return path
+    End Function
+
+    ' Values sin(2π·i/period) for i = 0 to count - 1, with six decimals.
+    Private Shared Function Sine(count As Integer, period As Double) As IEnumerable(Of String)
+        Return Enumerable.Range(0, count).Select(Function(i) Math.Sin(2 * Math.PI * i / period).ToString("F6"))
+    End Function
+
+    Private Shared Sub Analyse(form As Form, path As String, endPoint As String, sampleCount As String)
+        Box(form, "FileName").Text = path
+        Box(form, "StartP").Text = "1"
+        Box(form, "EndP").Text = endPoint
+        Box(form, "SampleTime").Text = "0.5"
+        Box(form, "SampleN").Text = sampleCount
+        Click(form, "Button2")
+    End Sub
+
     <Fact>
     Public Sub ReenterClearsTheBoxesAndSetsTheHeaderLinesTo27()
         Using form As New Form1()
@@ -24,6 +45,30 @@ Public Class Form1Tests
                 Assert.Equal("", Box(form, name).Text.Trim())
             Next
             Assert.Equal("27", Box(form, "LineH").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnalyseGivesThePeriodAndWaveCountOfAnEightSecondSine()
+        Using form As New Form1()
+            form.Show()
+            Analyse(form, DataFile(27, Sine(2048, 16)), "1025", "1024")
+            Assert.Equal("2048", Box(form, "DataN").Text)
+            Assert.Equal("8.000", Box(form, "MeanT").Text)
+            Assert.Equal("0.125", Box(form, "PeakF").Text)
+            Assert.Equal("63", Box(form, "Number").Text)
+            Assert.Equal("0.016", Box(form, "Epsilon").Text)
+            Assert.Equal("0.397", Box(form, "Diverge").Text)
+            Assert.Equal("149.051", Box(form, "PeakS").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnalyseReadsUpToTheFirstLineThatIsNotANumber()
+        Using form As New Form1()
+            form.Show()
+            Analyse(form, DataFile(27, Sine(40, 16).Concat({"end", "1", "2"})), "33", "32")
+            Assert.Equal("40", Box(form, "DataN").Text)
         End Using
     End Sub
 End Class
