@@ -59,12 +59,12 @@ Public Class Form1
         End If
 
         Try
-            j = 0
+            j = 1
             readData = Fs.ReadLine
             Data(j) = Double.Parse(readData)
             Do While (readData IsNot Nothing)
                 readData = Fs.ReadLine
-                Data(j) = Double.Parse(readData)
+                Data(j + 1) = Double.Parse(readData)
                 j = j + 1
             Loop
         Catch ex As Exception
@@ -97,9 +97,9 @@ Public Class Form1
             End If
         Next m
         For m = 1 To j
-            ' Scales ±FDY onto 0..PH around the centre line. Screen y grows downward, so positive
-            ' values plot low.
-            xdata(m) = Data(m) / FDY * PHN + PHN
+            ' Scales ±FDY onto PH..0 around the centre line. Screen y grows downward, so the value
+            ' is subtracted and positive values plot high.
+            xdata(m) = PHN - Data(m) / FDY * PHN
         Next
         pen.Color = Color.LightGray
         'L取最大100整數
@@ -119,13 +119,14 @@ Public Class Form1
         Next
         '刻度設定
         DY = L / PW
-        ' DPX is the whole number of samples per pixel, at least 1. For example, 1300/769 gives 1.
+        ' DPX is the whole number of samples per pixel, at least 1, rounded up. For example, 1300
+        ' values give L = 1400, and 1400/769 gives 2.
         If DY > 1 Then
             If DY - Int(DY) = 0 Then
                 DPX = Int(DY)
             End If
             If DY - Int(DY) <> 0 Then
-                DPX = Int(DY)
+                DPX = Int(DY) + 1
             End If
         End If
         If DY <= 1 Then
@@ -136,10 +137,11 @@ Public Class Form1
         ' PH and PN are reused here as y values, so they no longer hold the height or the column
         ' count.
         For m = 2 To PW
-            If DPX * (m - 1) < j Then
+            ' Pixel m shows sample DPX·(m - 1), so the line to pixel m + 1 ends at sample DPX·m.
+            If DPX * m <= j Then
                 Lt3 = m + 1
-                PH = CInt(xdata(m))
-                PN = CInt(xdata(CInt(DPX * (m - 1))))
+                PH = CInt(xdata(CInt(DPX * (m - 1))))
+                PN = CInt(xdata(CInt(DPX * m)))
                 g1.DrawLine(pen, m, PH, Lt3, PN)
             End If
         Next m

@@ -71,5 +71,26 @@ Public Class Form1Tests
             Assert.Equal("40", Box(form, "DataN").Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub DrawShowsTheNumberOfValues()
+        Using form As New Form1()
+            form.Show()
+            Box(form, "FileName").Text = DataFile(27, Sine(2048, 16))
+            Click(form, "Button1")
+            Assert.Equal("2048", Box(form, "DataN").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DrawWithNoHeaderLinesReadsTheWholeFile()
+        Using form As New Form1()
+            form.Show()
+            Box(form, "FileName").Text = DataFile(0, Sine(600, 200))
+            Box(form, "LineH").Text = "0"
+            Click(form, "Button1")
+            Assert.Equal("600", Box(form, "DataN").Text)
+        End Using
+    End Sub
 End Class
 End Namespace
