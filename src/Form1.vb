@@ -30,7 +30,7 @@ Public Class Form1
         Dim xdata(20001) As Double
         Dim FDY As Double
         Dim DY As Double
-        Dim Data(200001) As Double
+        Dim Data(20001) As Double
         Dim L As Integer
         Dim RL As Integer
         'RL檔頭排除行數
@@ -75,6 +75,7 @@ Public Class Form1
         DataN.Text = j.ToString
 
         ' Drawings through CreateGraphics are not kept and vanish when the box repaints.
+        If g1 IsNot Nothing Then g1.Dispose()
         g1 = PictureBox1.CreateGraphics
         PH = PictureBox1.Height
         PW = PictureBox1.Width
@@ -343,14 +344,14 @@ Public Class Form1
         dynum = 1 / FFTN / SamplT
         For i = 1 To m2
             Dgree = 2
-            If i = 1 Or i = m2 Then
+            If i = m2 Then
                 Dgree = 1
             End If
             Dim DXY As Double
             ' The arrays are 1-based: xData(1) holds frequency 0, so frequency i·dynum is at i + 1.
             DXY = xData(i + 1) * xData(i + 1) + zData(i + 1) * zData(i + 1)
-            ' One-sided spectrum: interior bins are doubled to add in the negative frequencies,
-            ' and the end bins are counted once.
+            ' One-sided spectrum: bins are doubled to add in the negative frequencies, and the
+            ' Nyquist bin i = m2 is counted once.
             Sxx(i) = Dgree * 2 * SamplT / FFTN * DXY
         Next
 
@@ -370,10 +371,10 @@ Public Class Form1
         ' ε = sqrt(1 - m2²/(m0·m4)).
         Nu = Math.Sqrt(1 - bb(2) ^ 2 / bb(0) / bb(4))
         Mu2 = Math.Abs(Sxx(1))
+        T02 = dynum
         For i = 1 To m2
             If Math.Abs(Sxx(i)) > Mu2 Then
                 Mu2 = Math.Abs(Sxx(i))
-                ' T02 changes only when a bin beats Sxx(1), so a peak in bin 1 leaves it at 0.
                 T02 = i * dynum
             End If
         Next i

@@ -53,10 +53,10 @@ namespace Spectrum
                 // Scales amplitude 1.0 to the largest 32-bit value, 2147483647.
                 int t_value = (int)Math.Round(wave * (Math.Pow(2, 31) - 1));
                 // Bytes are written lowest first, in little-endian order.
-                buffer[n * 4] = (byte)(t_value & 0xFF);
-                buffer[n * 4 + 1] = (byte)((t_value & 0xFF00) >> 8);
-                buffer[n * 4 + 2] = (byte)((t_value & 0xFF0000) >> 16);
-                buffer[n * 4 + 3] = (byte)((t_value & 0xFF000000) >> 24);
+                buffer[offset + n * 4] = (byte)(t_value & 0xFF);
+                buffer[offset + n * 4 + 1] = (byte)((t_value & 0xFF00) >> 8);
+                buffer[offset + n * 4 + 2] = (byte)((t_value & 0xFF0000) >> 16);
+                buffer[offset + n * 4 + 3] = (byte)((t_value & 0xFF000000) >> 24);
             }
             flag = false;
             return count;

@@ -60,6 +60,10 @@ Public Class Form1Tests
             Assert.Equal("0.016", Box(form, "Epsilon").Text)
             Assert.Equal("0.397", Box(form, "Diverge").Text)
             Assert.Equal("149.051", Box(form, "PeakS").Text)
+            ' One period in the window: the peak lies in the lowest non-zero bin, 1/32 Hz.
+            Analyse(form, DataFile(27, Sine(64, 64)), "65", "64")
+            Assert.Equal("0.031", Box(form, "PeakF").Text)
+            Assert.Equal("9.003", Box(form, "PeakS").Text)
         End Using
     End Sub
 
@@ -79,6 +83,10 @@ Public Class Form1Tests
             Box(form, "FileName").Text = DataFile(27, Sine(2048, 16))
             Click(form, "Button1")
             Assert.Equal("2048", Box(form, "DataN").Text)
+            ' Past the 20000 values that the window takes, reading stops at the last slot.
+            Box(form, "FileName").Text = DataFile(27, Sine(20500, 16))
+            Click(form, "Button1")
+            Assert.Equal("20001", Box(form, "DataN").Text)
         End Using
     End Sub
 
