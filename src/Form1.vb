@@ -14,17 +14,13 @@ Public Class Form1
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim FName As String
         Dim readData As String
-        Dim h As Integer
         Dim m As Integer
         Dim j As Integer
-        Dim yMax As Double
         Dim PH As Integer
         Dim PW As Integer
         'PW時畫面寬度,PH畫面高度
         Dim PN As Integer
         'PN時畫面欄數
-        Dim PWN As Integer
-        'PWN每格寬度
         Dim PHN As Integer
         '1/2畫面高度
         Dim xdata(20001) As Double
@@ -37,14 +33,10 @@ Public Class Form1
         Dim LT As Integer
         'LT時序每筆數據占空間
         Dim LP As Integer
-        Dim LP1 As Integer
-        'LP1畫面寬度除數據數的比
-        Dim LP2 As Integer
         Dim LX As Integer
         Dim LT2 As Integer
         Dim Lt3 As Integer
         Dim DPX As Double
-        Dim DPY As Double
         Dim i As Integer
 
         FName = FileName.Text
@@ -160,8 +152,6 @@ Public Class Form1
         Dim FFTN As Integer
         Dim Qseq As Integer
         '序列長度
-        Dim Dseq As Integer
-        '取樣數據
 
         SP = Integer.Parse(StartP.Text)
         EP = Integer.Parse(EndP.Text)
@@ -186,7 +176,6 @@ Public Class Form1
         Dim zData(20001) As Double
 
         Dim i As Integer
-        Dim sum As Double
         Dim NData As Integer
         Dim j As Integer
         Dim k As Integer
