@@ -35,7 +35,6 @@ Public Class Form1
         Dim LP As Integer
         Dim LX As Integer
         Dim LT2 As Integer
-        Dim Lt3 As Integer
         Dim DPX As Double
         Dim i As Integer
 
@@ -107,8 +106,7 @@ Public Class Form1
         For i = 2 To PN + 2
             LX = (i - 1) * LT
             LT2 = (i - 1) * LP
-            readData = LT2.ToString
-            g1.DrawString(readData, myfont, brush, LX - 50, 120)
+            g1.DrawString(LT2.ToString, myfont, brush, LX - 50, 120)
         Next
         '刻度設定
         DY = L / PW
@@ -127,15 +125,10 @@ Public Class Form1
         End If
 
         pen.Color = Color.Blue
-        ' PH and PN are reused here as y values, so they no longer hold the height or the column
-        ' count.
         For m = 2 To PW
             ' Pixel m shows sample DPX·(m - 1), so the line to pixel m + 1 ends at sample DPX·m.
             If DPX * m <= j Then
-                Lt3 = m + 1
-                PH = CInt(xdata(CInt(DPX * (m - 1))))
-                PN = CInt(xdata(CInt(DPX * m)))
-                g1.DrawLine(pen, m, PH, Lt3, PN)
+                g1.DrawLine(pen, m, CInt(xdata(CInt(DPX * (m - 1)))), m + 1, CInt(xdata(CInt(DPX * m))))
             End If
         Next m
     End Sub
@@ -166,7 +159,6 @@ Public Class Form1
         Dim Mu2 As Double
         Dim sigma As Double
         Dim Nu As Double
-        Dim LinePass As Double
         Dim T02 As Double
         Dim readData As String
         Dim dir As Integer
@@ -210,8 +202,7 @@ Public Class Form1
         ' Shifts the segment down to start at index 1. The read index SP+i-1 is at least i, so no
         ' value is overwritten before it is read.
         For i = 1 To Qseq
-            LinePass = Data(SP + i - 1)
-            Data(i) = LinePass
+            Data(i) = Data(SP + i - 1)
         Next i
 
         mean = 0
