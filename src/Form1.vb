@@ -224,7 +224,7 @@ Public Class Form1
         ReDim xData(4097), zData(4097)
         Dim Sxx(2049) As Double
 
-        Dim pi As Double = 3.141592653589793
+        Dim pi As Double = Math.PI
         Dim pi2 As Double = pi * 2
         'pi2 為2pi
         Dim nn As Integer

@@ -25,7 +25,7 @@ namespace Spectrum
             int[] k = { 20, 30, 40, 50, 70, 100 };
             // Maps the frequency to a pixel x on a log scale: 100 gives (800 - 480) * 0.8 = 256,
             // and 20 gives about 32.
-            int x = (int)((400 * Math.Log10((double)a) - 480) * 0.8);
+            int x = (int)((400 * Math.Log10(a) - 480) * 0.8);
             for (int i = 0;i < 6;i++)
             {
                 // A line and label are drawn only when a equals one of 20, 30, 40, 50, 70 or 100

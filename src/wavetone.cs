@@ -51,7 +51,7 @@ namespace Spectrum
                 // when s is 96000.
                 time += 1 / samplerate;
                 // Scales amplitude 1.0 to the largest 32-bit value, 2147483647.
-                int t_value = (int)Math.Round(wave * (Math.Pow(2, 31) - 1));
+                int t_value = (int)Math.Round(wave * int.MaxValue);
                 // Bytes are written lowest first, in little-endian order.
                 buffer[offset + n * 4] = (byte)(t_value & 0xFF);
                 buffer[offset + n * 4 + 1] = (byte)((t_value & 0xFF00) >> 8);
