@@ -156,12 +156,12 @@ Public Class Form1
         Dim Fs As TextReader = My.Computer.FileSystem.OpenTextFileReader(FName, System.Text.Encoding.Default)
 
         Dim mean As Double
-        Dim Mu2 As Double
-        Dim sigma As Double
-        Dim Nu As Double
-        Dim T02 As Double
+        Dim Speak As Double
+        Dim Tmean As Double
+        Dim bandwidth As Double
+        Dim fpeak As Double
         Dim readData As String
-        Dim dir As Integer
+        Dim waveCount As Integer
 
         Dim Data(20001) As Double
         Dim xData(20001) As Double
@@ -212,14 +212,14 @@ Public Class Form1
         mean = mean / Qseq
         j = 1
         For k = 1 To Qseq - 1
-            ' Counts upward crossings of the segment mean. dir = crossings - 1, the whole waves
-            ' between the first and last crossing. With no crossings it is -1.
+            ' Counts upward crossings of the segment mean. waveCount = crossings - 1, the whole
+            ' waves between the first and last crossing. With no crossings it is -1.
             If Data(k) < mean And Data(k + 1) >= mean Then
                 DirectN(j) = k + 1
                 j = j + 1
             End If
         Next k
-        dir = j - 2
+        waveCount = j - 2
 
         ReDim xData(4097), zData(4097)
         Dim Sxx(2049) As Double
@@ -347,29 +347,29 @@ Public Class Form1
 
         ' From here mean holds m0, not the time average.
         mean = bb(0)
-        sigma = Math.Sqrt(bb(0) / bb(2))
+        Tmean = Math.Sqrt(bb(0) / bb(2))
         ' ε = sqrt(1 - m2²/(m0·m4)).
-        Nu = Math.Sqrt(1 - bb(2) ^ 2 / bb(0) / bb(4))
-        Mu2 = Math.Abs(Sxx(1))
-        T02 = dynum
+        bandwidth = Math.Sqrt(1 - bb(2) ^ 2 / bb(0) / bb(4))
+        Speak = Math.Abs(Sxx(1))
+        fpeak = dynum
         For i = 1 To m2
-            If Math.Abs(Sxx(i)) > Mu2 Then
-                Mu2 = Math.Abs(Sxx(i))
-                T02 = i * dynum
+            If Math.Abs(Sxx(i)) > Speak Then
+                Speak = Math.Abs(Sxx(i))
+                fpeak = i * dynum
             End If
         Next i
-        MeanT.Text = sigma.ToString("f3")
-        '平均時間=sigma
-        Number.Text = dir.ToString
-        '分析波個數=dir
-        PeakS.Text = Mu2.ToString("f3")
-        '最大密度Speak=MU2
-        Epsilon.Text = Nu.ToString("f3")
+        MeanT.Text = Tmean.ToString("f3")
+        '平均時間=Tmean
+        Number.Text = waveCount.ToString
+        '分析波個數=waveCount
+        PeakS.Text = Speak.ToString("f3")
+        '最大密度Speak=Speak
+        Epsilon.Text = bandwidth.ToString("f3")
         '頻寬參數ε=Epsilon
         Diverge.Text = mean.ToString("f3")
         '分散σ=Divergence
-        PeakF.Text = T02.ToString("f3")
-        'POINT=T02
+        PeakF.Text = fpeak.ToString("f3")
+        'POINT=fpeak
 
     End Sub
 
